@@ -3,7 +3,7 @@ Public Class FrmMain
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error GoTo hell
         On Error Resume Next
-        Kill("Data\ServerData\ServerList.txt")
+        Kill("Data/ServerData/ServerList.txt")
         On Error Resume Next
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CytaFen\RenegadeLauncher", "Port", ServPort.Text)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CytaFen\RenegadeLauncher", "Name", ServName.Text)
@@ -33,10 +33,10 @@ hell:
         On Error GoTo Hell
         On Error Resume Next
         Dim skin As Boolean
-        Dim skin2 As Boolean = My.Computer.FileSystem.FileExists("Data\Skins\Config\config.txt")
-        skin = My.Computer.FileSystem.FileExists("Data\Skins\Config\config.txt")
+        Dim skin2 As Boolean = My.Computer.FileSystem.FileExists("Data/Skins/Config/config.txt")
+        skin = My.Computer.FileSystem.FileExists("Data/Skins/Config/config.txt")
 
-        Dim textcolor As String = My.Computer.FileSystem.ReadAllText("Data\Skins\Config\textboxcolor.txt")
+        Dim textcolor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/textboxcolor.txt")
         ServIP.BackColor = Color.FromName(textcolor)
         ServName.BackColor = Color.FromName(textcolor)
         ServNews.BackColor = Color.FromName(textcolor)
@@ -47,7 +47,7 @@ hell:
 
 
         If skin2 = True Then
-            Dim fontcolor As String = My.Computer.FileSystem.ReadAllText("Data\Skins\Config\config.txt")
+            Dim fontcolor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
             Me.ForeColor = Color.FromName(fontcolor)
             StatusStrip.ForeColor = Color.FromName(fontcolor)
             Menu1.ForeColor = Color.FromName(fontcolor)
@@ -57,9 +57,9 @@ hell:
             ServPort.ForeColor = Color.FromName(fontcolor)
 
 
-            Dim background As String = My.Computer.FileSystem.ReadAllText("Data\Skins\Config\config.txt")
-            Me.BackgroundImage = System.Drawing.Image.FromFile("Data\Skins\background.bmp", ScaleChildren)
-            BtnConnect.BackgroundImage = System.Drawing.Image.FromFile("Data\skins\Directc.bmp", ScaleChildren)
+            Dim background As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
+            Me.BackgroundImage = System.Drawing.Image.FromFile("Data/Skins/background.bmp", ScaleChildren)
+            BtnConnect.BackgroundImage = System.Drawing.Image.FromFile("Data/Skins/Directc.bmp", ScaleChildren)
             BtnConnect.BackColor = System.Drawing.Color.Transparent
             Tray.Visible = True
             Tray.ContextMenuStrip = TryMenu
@@ -73,22 +73,22 @@ hell:
         ShowInTaskbar = True
 
 
-        Dim news As Boolean = My.Computer.FileSystem.FileExists("Data\ServerData\News.txt")
+        Dim news As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/News.txt")
         If news = True Then
-            Kill("Data\ServerData\News.txt")
+            Kill("Data/ServerData/News.txt")
         End If
 
-        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/News.txt", "Data\ServerData\News.txt")
+        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/News.txt", "Data/ServerData/News.txt")
 
-        Dim Read5 As String = My.Computer.FileSystem.ReadAllText("Data\ServerData\News.txt")
+        Dim Read5 As String = My.Computer.FileSystem.ReadAllText("Data/ServerData/News.txt")
         ServNews.Text = Read5
         'start finding servers
-        Dim bye56 As Boolean = My.Computer.FileSystem.FileExists("Data\ServerData\News.txt")
+        Dim bye56 As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/News.txt")
         If bye56 = True Then
-            Kill("Data\ServerData\News.txt")
+            Kill("Data/ServerData/News.txt")
         End If
 
-        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data\ServerData\ServerList.txt")
+        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data/ServerData/ServerList.txt")
         Dim RenPath As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Westwood\Renegade", "InstallPath", "Default Value")
         Options.RenPath.Text = RenPath
 
@@ -101,9 +101,9 @@ hell:
         Dim serverip As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CytaFen\RenegadeLauncher", "Server", "Server")
         ServIP.Text = serverip
 
-        Dim bye6 As Boolean = My.Computer.FileSystem.FileExists("Data\ServerData\ServerList.txt")
+        Dim bye6 As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt")
         If bye6 = True Then
-            Dim sr As New System.IO.StreamReader("Data\ServerData\ServerList.txt")
+            Dim sr As New System.IO.StreamReader("Data/ServerData/ServerList.txt")
             While sr.EndOfStream = False
                 ServIP.Items.Add(sr.ReadLine)
             End While
@@ -135,7 +135,7 @@ Hell:
             If CheckBox1.Checked Then
                 Shell(Options.REVpath.Text & " +connect" & ServIP.Text & ":" & ServPort.Text & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
             Else
-                My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "Launch.dat")
+                My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "launch.dat")
                 Dim ServIP8 As String = ReadLaunchAddress("launch.dat")
                 Shell(Options.REVpath.Text & " +connect" & ServIP8 & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
                 Kill("launch.dat")
@@ -147,7 +147,7 @@ Hell:
                 Shell(Options.RenPath.Text & " +connect" & ServIP.Text & ":" & ServPort.Text & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
 
             Else
-                My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "Launch.dat")
+                My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "launch.dat")
                 Dim ServIP8 As String = ReadLaunchAddress("launch.dat")
                 Shell(Options.RenPath.Text & " +connect" & ServIP8 & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
                 Kill("launch.dat")
@@ -202,7 +202,7 @@ hell:
             Shell(Options.RenPath.Text & " +connect" & ServIP.Text & ":" & ServPort.Text & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
 
         Else
-            My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "Launch.dat")
+            My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "launch.dat")
             Dim ServIP8 As String = ReadLaunchAddress("launch.dat")
             Shell(Options.RenPath.Text & " +connect" & ServIP8 & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
             Kill("launch.dat")
@@ -335,15 +335,15 @@ hell:
 
     Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
-        Kill("Data\ServerData\ServerList.txt")
+        Kill("Data/ServerData/ServerList.txt")
         On Error Resume Next
         ServIP.Items.Clear()
 
-        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data\ServerData\ServerList.txt")
+        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data/ServerData/ServerList.txt")
 
-        Dim bye6 As Boolean = My.Computer.FileSystem.FileExists("Data\ServerData\ServerList.txt")
+        Dim bye6 As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt")
         If bye6 = True Then
-            Dim sr As New System.IO.StreamReader("Data\ServerData\ServerList.txt")
+            Dim sr As New System.IO.StreamReader("Data/ServerData/ServerList.txt")
             While sr.EndOfStream = False
                 ServIP.Items.Add(sr.ReadLine)
             End While

@@ -44,14 +44,14 @@ Public Class Upload
 
         FrmMain.ServIP.Items.Clear()
         On Error Resume Next
-        Kill("Data\ServerData\ServerList.txt")
+        Kill("Data/ServerData/ServerList.txt")
         On Error Resume Next
         My.Computer.Network.DownloadFile _
-("http://lists.serverhost.example/RCServers/ServerList.txt", "Data\ServerData\ServerList.txt")
-        Dim exists As Boolean = My.Computer.FileSystem.FileExists("Data\ServerData\ServerList.txt")
+("http://lists.serverhost.example/RCServers/ServerList.txt", "Data/ServerData/ServerList.txt")
+        Dim exists As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt")
         'EXISTS CODE
         If exists = True Then
-            Dim f As New IO.StreamReader("Data\ServerData\ServerList.txt")
+            Dim f As New IO.StreamReader("Data/ServerData/ServerList.txt")
             Do Until f.EndOfStream
                 FrmMain.ServIP.Items.Add(f.ReadLine)
             Loop
@@ -80,18 +80,18 @@ errhand:
     End Sub
 
     Private Sub Upload_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim color1 As String = My.Computer.FileSystem.ReadAllText("Data\Skins\Config\textboxcolor.txt")
+        Dim color1 As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/textboxcolor.txt")
         name0.BackColor = Color.FromName(color1)
         ip.BackColor = Color.FromName(color1)
         port.BackColor = Color.FromName(color1)
         FrmMain.Status.Text = "Submit Server Open"
         'Begin Skin Code
-        Me.BackgroundImage = Image.FromFile("Data\Skins\background.bmp", Me.ScaleChildren)
-        Dim skinColor As String = My.Computer.FileSystem.ReadAllText("Data\Skins\Config\config.txt")
+        Me.BackgroundImage = Image.FromFile("Data/Skins/background.bmp", Me.ScaleChildren)
+        Dim skinColor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
         Me.ForeColor = Color.FromName(skinColor)
-        Me.BackgroundImage = Image.FromFile("Data\Skins\background.bmp")
-        OK_Button.BackgroundImage = Image.FromFile("Data\skins\add.bmp")
-        Cancel_Button.BackgroundImage = Image.FromFile("Data\skins\cancel.bmp")
+        Me.BackgroundImage = Image.FromFile("Data/Skins/background.bmp")
+        OK_Button.BackgroundImage = Image.FromFile("Data/Skins/add.bmp")
+        Cancel_Button.BackgroundImage = Image.FromFile("Data/Skins/cancel.bmp")
 
     End Sub
 End Class

@@ -34,9 +34,9 @@ Public Class Warning
 
     Private Sub Warning_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Begin Skin Code
-        Dim skinColor As String = My.Computer.FileSystem.ReadAllText("Data\Skins\Config\config.txt")
+        Dim skinColor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
         Me.ForeColor = Color.FromName(skinColor)
-        Me.BackgroundImage = Image.FromFile("Data\Skins\background.bmp", Me.ScaleChildren)
+        Me.BackgroundImage = Image.FromFile("Data/Skins/background.bmp", Me.ScaleChildren)
         Beep()
         Beep()
         Beep()

@@ -1,0 +1,3 @@
+Public Class Guest_Book
+
+End Class
