@@ -38,7 +38,7 @@ Partial Class Popout
         Me.TextBox1.ReadOnly = True
         Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBox1.Size = New System.Drawing.Size(408, 220)
-        Me.TextBox1.TabIndex = 0
+        Me.TextBox1.TabIndex = 3
         '
         'Label1
         '
@@ -46,7 +46,7 @@ Partial Class Popout
         Me.Label1.Location = New System.Drawing.Point(9, 241)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(53, 13)
-        Me.Label1.TabIndex = 1
+        Me.Label1.TabIndex = 2
         Me.Label1.Text = "Message:"
         '
         'TextBox2
@@ -54,14 +54,14 @@ Partial Class Popout
         Me.TextBox2.Location = New System.Drawing.Point(68, 238)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(271, 20)
-        Me.TextBox2.TabIndex = 2
+        Me.TextBox2.TabIndex = 0
         '
         'Button1
         '
         Me.Button1.Location = New System.Drawing.Point(345, 236)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 3
+        Me.Button1.TabIndex = 1
         Me.Button1.Text = "Send"
         Me.Button1.UseVisualStyleBackColor = True
         '
