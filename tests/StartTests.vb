@@ -12,4 +12,24 @@ Public Class StartTests
                 Assert.Empty(Messages)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub WithoutSkinListOrGameTheStartSaysWhatIsMissing()
+        Run(Sub()
+                Reset()
+                Dim game As String = CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Westwood\Renegade", "InstallPath", Nothing))
+                IO.File.Move("Data/Skins/Config/config.txt", "config.txt")
+                IO.File.Delete(Site & "RCServers/ServerList.txt")
+                Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Westwood\Renegade", "InstallPath", "/nowhere/game.exe")
+                Try
+                    Dim main As Renegade_Connector.FrmMain = Renegade_Connector.My.MyProject.Forms.FrmMain
+                    main.Show()
+                    Assert.Equal("Launch", main.BtnConnect.Text)
+                    Assert.Equal({"Error 80", "Error 81", "Error 83"}, Messages.Where(Function(m) m.StartsWith("Error")).Select(Function(m) m.Substring(0, 8)).ToArray())
+                Finally
+                    IO.File.Move("config.txt", "Data/Skins/Config/config.txt")
+                    Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Westwood\Renegade", "InstallPath", game)
+                End Try
+            End Sub)
+    End Sub
 End Class
