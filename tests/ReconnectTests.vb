@@ -1,5 +1,3 @@
-Imports Renegade_Connector.My
-
 Public Class ReconnectTests
     Private Shared Function WarningShown() As Boolean
         Return Application.OpenForms.OfType(Of Renegade_Connector.Warning).Any(Function(w) w.Visible)

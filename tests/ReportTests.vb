@@ -1,5 +1,3 @@
-Imports Renegade_Connector.My
-
 Public Class ReportTests
     Private Shared Function Mails() As String()
         Return IO.Directory.GetFiles(Root & "/run/mail/new")

@@ -1,5 +1,3 @@
-Imports Renegade_Connector.My
-
 Public Class ServerListTests
     <Fact>
     Public Sub RefreshShowsANewlyListedServer()

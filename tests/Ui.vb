@@ -1,7 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.Threading
-Imports Renegade_Connector.My
-
 'Runs the program's forms on one thread, as the program does (My.Forms keeps one set a thread),
 'closes the message boxes they show and keeps their text, and resets the stand-ins between tests.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
