@@ -10,7 +10,7 @@ Public Class Upload
             Exit Sub
         End If
         FrmMain.Status.Text = "Uploading...."
-        My.Computer.FileSystem.WriteAllText("ServIP_" & name0.Text & ".dat", ip.Text + ":" + port.Text, True)
+        My.Computer.FileSystem.WriteAllText("ServIP_" & name0.Text & ".dat", ip.Text + ":" + port.Text, False)
         'Upload NewIP
         Dim request As FtpWebRequest = DirectCast _
         (WebRequest.Create("ftp://serverhost.example/RCServers/ServIP_" _
@@ -27,7 +27,7 @@ Public Class Upload
         requestStream.Dispose()
         'Upload to main server list
         My.Computer.Network.DownloadFile _
-    ("http://lists.serverhost.example/RCServers/ServerList.txt", "ServerList.txt")
+    ("http://lists.serverhost.example/RCServers/ServerList.txt", "ServerList.txt", "", "", False, 100000, True)
         My.Computer.FileSystem.WriteAllText("ServerList.txt", vbNewLine & name0.Text, True)
         Kill("ServIP_" & name0.Text & ".dat")
         Dim request2 As FtpWebRequest = DirectCast _

@@ -18,6 +18,8 @@ Public Class ServerListTests
                 MyProject.Forms.Upload.name0.Text = "Canyon Rim"
                 MyProject.Forms.Upload.ip.Text = "127.0.0.1"
                 MyProject.Forms.Upload.port.Text = "4853"
+                IO.File.WriteAllText("ServIP_Canyon Rim.dat", "127.0.0.1:4800") 'as a failed upload leaves them
+                IO.File.WriteAllText("ServerList.txt", "Gone Server")
                 MyProject.Forms.Upload.OK_Button.PerformClick()
                 Assert.Equal({"Complete"}, Messages)
                 Assert.Equal("127.0.0.1:4853", IO.File.ReadAllText(Site & "RCServers/ServIP_Canyon Rim.dat"))
