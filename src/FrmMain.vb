@@ -88,7 +88,7 @@ hell:
             Kill("Data/ServerData/News.txt")
         End If
 
-        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data/ServerData/ServerList.txt")
+        My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data/ServerData/ServerList.txt", "", "", False, 100000, True)
         Dim RenPath As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Westwood\Renegade", "InstallPath", "Default Value")
         Options.RenPath.Text = RenPath
 

@@ -4,7 +4,10 @@ Public Class StartTests
         Run(Sub()
                 SetSaved("Name", "Tester")
                 SetSaved("Port", "4321")
-                Dim main As Renegade_Connector.FrmMain = Start()
+                Reset()
+                IO.File.WriteAllText("Data/ServerData/ServerList.txt", "Gone Server") 'as File > Exit leaves it
+                Dim main As Renegade_Connector.FrmMain = MyProject.Forms.FrmMain
+                main.Show()
                 Assert.Contains("Welcome to the Renegade Connector!", main.ServNews.Text)
                 Assert.Equal({"Island Base", "Field"}, main.ServIP.Items.Cast(Of String).ToArray())
                 Assert.Equal("Tester", main.ServName.Text)
