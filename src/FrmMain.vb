@@ -257,7 +257,7 @@ hell:
         End If
         Exit Sub
 hell:
-        Resume
+        Exit Sub
 
     End Sub
 

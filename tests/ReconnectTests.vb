@@ -30,6 +30,17 @@ Public Class ReconnectTests
     End Sub
 
     <Fact>
+    Public Sub AFailingGameWatchDoesNotHangTheWindow()
+        Run(Sub()
+                Dim main As Renegade_Connector.FrmMain = Start()
+                main.Label8.Text = "x"
+                MyProject.Forms.Options.CheckBox2.Checked = True
+                WaitFor(Function() False, 2)
+                Assert.False(WarningShown())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CancelStopsTheCountAndStartsNothing()
         Run(Sub()
                 Dim main As Renegade_Connector.FrmMain = Start()

@@ -54,7 +54,7 @@ Public Module Ui
                          End Try
                          done.Set()
                      End Sub)
-            done.Wait()
+            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The forms' thread hangs.")
         End Using
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
