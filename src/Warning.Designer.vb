@@ -62,6 +62,7 @@ Partial Class Warning
         'Timer1
         '
         Me.Timer1.Enabled = True
+        Me.Timer1.Interval = 1000
         '
         'Warning
         '

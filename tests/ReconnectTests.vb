@@ -12,8 +12,8 @@ Public Class ReconnectTests
                 main.ServPort.Text = "4852"
                 MyProject.Forms.Options.CheckBox2.Checked = True
                 Assert.True(WaitFor(AddressOf WarningShown, 15))
-                Assert.Empty(GameRuns())
-                Assert.True(WaitFor(Function() GameRuns().Length = 1, 10))
+                Assert.False(WaitFor(Function() GameRuns().Length > 0, 5))
+                Assert.True(WaitFor(Function() GameRuns().Length = 1, 30))
                 Assert.Contains("+connect127.0.0.1:4852+netplayername", GameRuns()(0))
             End Sub)
     End Sub
@@ -46,6 +46,7 @@ Public Class ReconnectTests
                 Dim main As Renegade_Connector.FrmMain = Start()
                 main.ServIP.Text = "Field"
                 MyProject.Forms.Warning.Show()
+                MyProject.Forms.Warning.Label2.Text = "3"
                 MyProject.Forms.Warning.Button1.PerformClick()
                 Assert.True(WaitFor(Function() Messages.Count = 1))
                 Assert.Contains("no longer auto reconnect", Messages(0))
