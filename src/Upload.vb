@@ -89,6 +89,7 @@ errhand:
         Me.BackgroundImage = Image.FromFile("Data/Skins/background.bmp", Me.ScaleChildren)
         Dim skinColor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
         Me.ForeColor = Color.FromName(skinColor)
+        Me.BackgroundImage.Dispose()
         Me.BackgroundImage = Image.FromFile("Data/Skins/background.bmp")
         OK_Button.BackgroundImage = Image.FromFile("Data/Skins/add.bmp")
         Cancel_Button.BackgroundImage = Image.FromFile("Data/Skins/cancel.bmp")
