@@ -1,6 +1,6 @@
 Public Class FrmMain
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error GoTo hell
         On Error Resume Next
         Kill("Data/ServerData/ServerList.txt")
@@ -16,7 +16,7 @@ hell:
         MsgBox("A probem was detected and Direct Connector has stopped" & vbCrLf & "Error Number" & vbCrLf & Err.Number & vbCrLf & "Error Description:" & vbCrLf & Err.Description)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ServPort.Enabled = False
 
         Dim dookie6 As Boolean = My.Computer.FileSystem.FileExists("IPlist.dat")
@@ -127,7 +127,7 @@ Hell:
         MsgBox("A probem was detected and Direct Connector has stopped" & vbCrLf & "Error Number" & vbCrLf & Err.Number & vbCrLf & "Error Description:" & vbCrLf & Err.Description)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConnect.Click
+    Private Sub BtnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConnect.Click
         On Error GoTo hell2
         Status.Text = "Pending Game Start..."
         If Options.REV.Checked Then
@@ -175,19 +175,19 @@ hell:
         Upload.Show()
     End Sub
 
-    Private Sub ComboBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ServIP.TextChanged
+    Private Sub ServIP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ServIP.TextChanged
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\CytaFen\RenegadeLauncher", "Server", ServIP.Text)
 
     End Sub
 
-    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Tray.MouseDoubleClick
+    Private Sub Tray_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Tray.MouseDoubleClick
         Me.Show()
         Me.TopMost = True
         Me.TopMost = False
 
     End Sub
 
-    Private Sub Form1_MaximumSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MaximumSizeChanged
+    Private Sub FrmMain_MaximumSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MaximumSizeChanged
         Me.Hide()
     End Sub
 
@@ -217,13 +217,13 @@ hell:
         On Error Resume Next
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub FrmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             Me.Hide()
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GameExe.Tick
+    Private Sub GameExe_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GameExe.Tick
         On Error GoTo hell
         Label8.Text = Label8.Text - 1
         Dim objWMIService As Object
@@ -321,7 +321,7 @@ hell:
         mailform.TextBox3.Enabled = False
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         MsgBox("CytaFen Productions 2009" & vbNewLine & "Renegade Connector 2.5 RC1" & vbNewLine & "Made By: Priretro" & vbNewLine & "Http://www.PriretroValladex.example", MsgBoxStyle.Information)
     End Sub
 
@@ -333,7 +333,7 @@ hell:
         Options.Show()
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
         Kill("Data/ServerData/ServerList.txt")
         On Error Resume Next
