@@ -19,8 +19,7 @@ hell:
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ServPort.Enabled = False
 
-        Dim dookie6 As Boolean = My.Computer.FileSystem.FileExists("IPlist.dat")
-        If dookie6 = True Then
+        If My.Computer.FileSystem.FileExists("IPlist.dat") Then
             Kill("IPlist.dat")
         End If
 
@@ -33,7 +32,6 @@ hell:
         On Error GoTo Hell
         On Error Resume Next
         Dim skin As Boolean
-        Dim skin2 As Boolean = My.Computer.FileSystem.FileExists("Data/Skins/Config/config.txt")
         skin = My.Computer.FileSystem.FileExists("Data/Skins/Config/config.txt")
 
         Dim textcolor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/textboxcolor.txt")
@@ -46,7 +44,7 @@ hell:
         StatusStrip.BackColor = Color.FromName(textcolor)
 
 
-        If skin2 = True Then
+        If skin = True Then
             Dim fontcolor As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
             Me.ForeColor = Color.FromName(fontcolor)
             StatusStrip.ForeColor = Color.FromName(fontcolor)
@@ -57,7 +55,6 @@ hell:
             ServPort.ForeColor = Color.FromName(fontcolor)
 
 
-            Dim background As String = My.Computer.FileSystem.ReadAllText("Data/Skins/Config/config.txt")
             Me.BackgroundImage = System.Drawing.Image.FromFile("Data/Skins/background.bmp", ScaleChildren)
             BtnConnect.BackgroundImage = System.Drawing.Image.FromFile("Data/Skins/Directc.bmp", ScaleChildren)
             BtnConnect.BackColor = System.Drawing.Color.Transparent
@@ -73,18 +70,15 @@ hell:
         ShowInTaskbar = True
 
 
-        Dim news As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/News.txt")
-        If news = True Then
+        If My.Computer.FileSystem.FileExists("Data/ServerData/News.txt") Then
             Kill("Data/ServerData/News.txt")
         End If
 
         My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/News.txt", "Data/ServerData/News.txt")
 
-        Dim Read5 As String = My.Computer.FileSystem.ReadAllText("Data/ServerData/News.txt")
-        ServNews.Text = Read5
+        ServNews.Text = My.Computer.FileSystem.ReadAllText("Data/ServerData/News.txt")
         'start finding servers
-        Dim bye56 As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/News.txt")
-        If bye56 = True Then
+        If My.Computer.FileSystem.FileExists("Data/ServerData/News.txt") Then
             Kill("Data/ServerData/News.txt")
         End If
 
@@ -101,8 +95,7 @@ hell:
         Dim serverip As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\CytaFen\RenegadeLauncher", "Server", "Server")
         ServIP.Text = serverip
 
-        Dim bye6 As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt")
-        If bye6 = True Then
+        If My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt") Then
             Dim sr As New System.IO.StreamReader("Data/ServerData/ServerList.txt")
             While sr.EndOfStream = False
                 ServIP.Items.Add(sr.ReadLine)
@@ -114,8 +107,7 @@ hell:
         End If
 
 
-        Dim RenPath2 As Boolean = My.Computer.FileSystem.FileExists(RenPath)
-        If RenPath2 = True Then
+        If My.Computer.FileSystem.FileExists(RenPath) Then
             Exit Sub
         Else
             MsgBox("Error 83: Renegade Is Not Installed Or You're Using The First Deacde Please Goto Options and put your Renegade Install in the correct please.", MsgBoxStyle.OkOnly)
@@ -136,8 +128,7 @@ Hell:
                 Shell(Options.REVpath.Text & " +connect" & ServIP.Text & ":" & ServPort.Text & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
             Else
                 My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "launch.dat")
-                Dim ServIP8 As String = ReadLaunchAddress("launch.dat")
-                Shell(Options.REVpath.Text & " +connect" & ServIP8 & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
+                Shell(Options.REVpath.Text & " +connect" & ReadLaunchAddress("launch.dat") & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
                 Kill("launch.dat")
 
             End If
@@ -148,8 +139,7 @@ Hell:
 
             Else
                 My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "launch.dat")
-                Dim ServIP8 As String = ReadLaunchAddress("launch.dat")
-                Shell(Options.RenPath.Text & " +connect" & ServIP8 & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
+                Shell(Options.RenPath.Text & " +connect" & ReadLaunchAddress("launch.dat") & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
                 Kill("launch.dat")
 
             End If
@@ -203,8 +193,7 @@ hell:
 
         Else
             My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServIP_" & ServIP.Text & ".dat", "launch.dat")
-            Dim ServIP8 As String = ReadLaunchAddress("launch.dat")
-            Shell(Options.RenPath.Text & " +connect" & ServIP8 & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
+            Shell(Options.RenPath.Text & " +connect" & ReadLaunchAddress("launch.dat") & "+netplayername " & """" & ServName.Text.Replace("""", "") & """" & " /multi", AppWinStyle.MinimizedFocus)
             Kill("launch.dat")
 
         End If
@@ -341,8 +330,7 @@ hell:
 
         My.Computer.Network.DownloadFile("http://cytafen.priretrolasley.example/RCServers/ServerList.txt", "Data/ServerData/ServerList.txt")
 
-        Dim bye6 As Boolean = My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt")
-        If bye6 = True Then
+        If My.Computer.FileSystem.FileExists("Data/ServerData/ServerList.txt") Then
             Dim sr As New System.IO.StreamReader("Data/ServerData/ServerList.txt")
             While sr.EndOfStream = False
                 ServIP.Items.Add(sr.ReadLine)
