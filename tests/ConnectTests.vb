@@ -49,8 +49,8 @@ Public Class ConnectTests
                 Dim rev As String = Root & "/run/rev.exe"
                 IO.File.Delete(rev)
                 Process.Start("ln", "-s " & Root & "/stubs/game.exe " & rev).WaitForExit()
-                Renegade_Connector.My.MyProject.Forms.Options.REV.Checked = True
-                Renegade_Connector.My.MyProject.Forms.Options.REVpath.Text = rev
+                MyProject.Forms.Options.REV.Checked = True
+                MyProject.Forms.Options.REVpath.Text = rev
                 main.ServIP.Text = "Field"
                 main.BtnConnect.PerformClick()
                 Assert.True(WaitFor(Function() GameRuns().Length = 1))

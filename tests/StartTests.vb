@@ -25,7 +25,7 @@ Public Class StartTests
                 IO.File.Delete(Site & "RCServers/ServerList.txt")
                 Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Westwood\Renegade", "InstallPath", "/nowhere/game.exe")
                 Try
-                    Dim main As Renegade_Connector.FrmMain = Renegade_Connector.My.MyProject.Forms.FrmMain
+                    Dim main As Renegade_Connector.FrmMain = MyProject.Forms.FrmMain
                     main.Show()
                     Assert.Equal("Launch", main.BtnConnect.Text)
                     Assert.Equal({"Error 80", "Error 81", "Error 83"}, Messages.Where(Function(m) m.StartsWith("Error")).Select(Function(m) m.Substring(0, 8)).ToArray())
